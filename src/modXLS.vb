@@ -29,8 +29,10 @@ Module modXLS
                     Dim T As New Termin
                     T.Datum = CDate(Datum).Date
                     ' A time cell comes back as a date on 1899-12-31, a text time as one on 0001-01-01.
-                    If Zelle(Leser, 1) IsNot Nothing Then T.Beginn = CDate(Zelle(Leser, 1)).TimeOfDay
-                    If Zelle(Leser, 2) IsNot Nothing Then T.Ende = CDate(Zelle(Leser, 2)).TimeOfDay
+                    Dim Beginn As Object = Zelle(Leser, 1)
+                    Dim Ende As Object = Zelle(Leser, 2)
+                    If Beginn IsNot Nothing Then T.Beginn = CDate(Beginn).TimeOfDay
+                    If Ende IsNot Nothing Then T.Ende = CDate(Ende).TimeOfDay
                     T.Betreff = CStr(Zelle(Leser, 3))
                     Termine.Add(T)
                 Loop
