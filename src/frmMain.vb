@@ -8,7 +8,10 @@ Public Class frmMain
     End Sub
 
     Private Sub btnXLSAuswahl_Click(sender As Object, e As EventArgs) Handles btnXLSAuswahl.Click
-        txtXLSDatei.Text = HoleDateinamen(get_path_only(txtXLSDatei.Text), "Excel-Datei|*.XLSX;*.XLS")
+        Dim Datei As String = HoleDateinamen(get_path_only(txtXLSDatei.Text), "Excel-Datei|*.XLSX;*.XLS")
+        ' A cancelled dialog keeps both paths.
+        If Datei.Length = 0 Then Exit Sub
+        txtXLSDatei.Text = Datei
         Dim Ext As String = GetExt(txtXLSDatei.Text)
         ' Only the extension is swapped and the dot is kept, so "C:\Termine\plan.xlsx" becomes
         ' "C:\Termine\plan.ICS".
@@ -20,7 +23,8 @@ Public Class frmMain
         ' With no folder in the ICS field, the dialog opens in the spreadsheet's folder.
         If Pfad.Length = 0 Then Pfad = get_path_only(txtXLSDatei.Text)
 
-        txtICSDatei.Text = HoleDateinamen(Pfad, "Internet-Kalender|*.ICS", False)
+        Dim Datei As String = HoleDateinamen(Pfad, "Internet-Kalender|*.ICS", False)
+        If Datei.Length > 0 Then txtICSDatei.Text = Datei
     End Sub
 
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -6,9 +6,9 @@ Module modFTP
         Dim Ziel As String = FTPServer
         If Right(Ziel, 1) <> "/" Then Ziel &= "/"
         Try
-            ' Shows a progress dialog with a 500 ms timeout. Errors only reach the message box and
+            ' Shows a progress dialog with a 100 s timeout. Errors only reach the message box and
             ' are not rethrown.
-            My.Computer.Network.UploadFile(Quelldatei, Ziel & Datei, Benutzer, Passwort, True, 500, FileIO.UICancelOption.DoNothing)
+            My.Computer.Network.UploadFile(Quelldatei, Ziel & Datei, Benutzer, Passwort, True, 100000, FileIO.UICancelOption.DoNothing)
             MsgBox(Datei & " erfolgriech auf " & Ziel & "hochgeladen!", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox("Fehler beim Upload der Datei " & Datei & vbNewLine & ex.Message, MsgBoxStyle.Critical)

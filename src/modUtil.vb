@@ -1,8 +1,8 @@
 Module modUtil
 
     ''' <summary>
-    ''' Returns the text after the last backslash, cut at the first space, so "C:\a\mein plan.ics"
-    ''' gives "mein". Any error gives "".
+    ''' Returns the text after the last backslash, so "C:\a\mein plan.ics" gives "mein plan.ics". Any
+    ''' error gives "".
     ''' </summary>
     Function get_file_only(ByVal F_Name As String) As String
         On Error GoTo L1
@@ -16,9 +16,6 @@ Module modUtil
             x = Mid(x, i + 1, Len(x))
             i = InStr(x, "\")
         Loop
-
-        i = InStr(1, x, " ")
-        If i > 0 Then x = Left(x, i - 1)
 
         get_file_only = x
 L0:

@@ -56,6 +56,14 @@ Public Class XLS2ICSTests
             Assert.True(Fenster.frmFTP.Enabled)
             Fenster.chkFTP.Checked = False
             Assert.False(Fenster.frmFTP.Enabled)
+
+            ' "..." beside the Excel field, cancelled: both paths stay.
+            Dim Abbruch As New Timer With {.Interval = 500, .Enabled = True}
+            AddHandler Abbruch.Tick, Sub() Application.OpenForms.Cast(Of Form)().Last().Close()
+            Fenster.btnXLSAuswahl.PerformClick()
+            Abbruch.Dispose()
+            Assert.Equal("C:\Termine\plan.xlsx", Fenster.txtXLSDatei.Text)
+            Assert.Equal("C:\Termine\plan.ICS", Fenster.txtICSDatei.Text)
         End Using
     End Sub
 
@@ -65,7 +73,7 @@ Public Class XLS2ICSTests
         Assert.Equal("C:\a\", get_path_only("C:\a\b.xls"))
         Assert.Equal("", get_path_only("b.xls"))
         Assert.Equal("plan.ics", get_file_only("C:\a\plan.ics"))
-        Assert.Equal("mein", get_file_only("C:\a\mein plan.ics"))
+        Assert.Equal("mein plan.ics", get_file_only("C:\a\mein plan.ics"))
         Assert.Equal("xlsx", GetExt("C:\a.b\plan.v2.xlsx"))
         Assert.Equal("", GetExt("plan"))
     End Sub
