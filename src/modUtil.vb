@@ -17,7 +17,6 @@ Module modUtil
             i = InStr(x, "\")
         Loop
 
-        get_file_only = x
 L0:
         get_file_only = x
         Exit Function
